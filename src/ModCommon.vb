@@ -9,7 +9,6 @@ Module ModCommon
     Public Pause As ClsTimeDelay
 
     Public Sub Main_Renamed()
-        Dim Path As String
 
         'Initialize all dlls necessary
         VXM = New ClsDriverVxm
