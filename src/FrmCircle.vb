@@ -57,13 +57,10 @@ Friend Class FrmCircle
     End Sub
 
     ''' <summary>
-    ''' Unloads the libraries on close. Cancel is read and written back unchanged, so this handler
-    ''' never cancels the close.
+    ''' Unloads the libraries on close. This handler never cancels the close.
     ''' </summary>
     Private Sub FrmCircle_Closing(ByVal eventSender As System.Object, ByVal eventArgs As System.ComponentModel.CancelEventArgs) Handles MyBase.Closing
-        Dim Cancel As Short = eventArgs.Cancel
         Call EndMain()
-        eventArgs.Cancel = Cancel
     End Sub
 
     Private Sub CmdExampleRun_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles CmdExampleRun.Click
